@@ -10,4 +10,12 @@ public class JobTests
         Assert.Equal(1, (int)LogType.Fehler);
         Assert.Equal(2, (int)LogType.Warnung);
     }
+
+    [Fact]
+    public void PreventStandbyKeepsSystemAndDisplayAwake()
+    {
+        var handler = new StandyHandler();
+        handler.PreventStandby();
+        Assert.Equal(EXECUTION_STATE.ES_DISPLAY_REQUIRED | EXECUTION_STATE.ES_SYSTEM_REQUIRED | EXECUTION_STATE.ES_CONTINUOUS, handler.PreventStandby());
+    }
 }
