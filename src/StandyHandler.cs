@@ -10,21 +10,21 @@ namespace SFDL.Core
 
         public EXECUTION_STATE PreventStandby()
         {
-            EXECUTION_STATE val;
+            EXECUTION_STATE previousState;
             try
             {
                 // ES_CONTINUOUS keeps these flags in force for this thread until another call
                 // changes them; the returned value is the previous state.
-                val = SetThreadExecutionState(EXECUTION_STATE.ES_DISPLAY_REQUIRED | EXECUTION_STATE.ES_SYSTEM_REQUIRED | EXECUTION_STATE.ES_CONTINUOUS);
+                previousState = SetThreadExecutionState(EXECUTION_STATE.ES_DISPLAY_REQUIRED | EXECUTION_STATE.ES_SYSTEM_REQUIRED | EXECUTION_STATE.ES_CONTINUOUS);
             }
             catch (Exception ex)
             {
                 ProjectData.SetProjectError(ex);
                 // Retries with ES_CONTINUOUS alone when the first call throws.
-                val = SetThreadExecutionState(EXECUTION_STATE.ES_CONTINUOUS);
+                previousState = SetThreadExecutionState(EXECUTION_STATE.ES_CONTINUOUS);
                 ProjectData.ClearProjectError();
             }
-            return val;
+            return previousState;
         }
     }
 
