@@ -1,7 +1,7 @@
 using SFDL.Core;
 using Xunit;
 
-public class JobTests
+public class CoreTests
 {
     [Fact]
     public void LogTypeValuesStayInDeclarationOrder()
